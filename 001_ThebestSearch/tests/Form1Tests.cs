@@ -60,7 +60,7 @@ namespace The_best_Search.Tests
         public void StartOpensOneTabOnTheHomePage()
         {
             Assert.Equal("The best Search- Northwind Labs", form.Text);
-            Assert.Equal(1, form.TabControl1.TabPages.Count);
+            Assert.Single(form.TabControl1.TabPages);
             Assert.Equal(Environment.GetEnvironmentVariable("MONO_WEBKIT_HOME"), form.TextBox1.Text);
             WaitFor(() => form.ToolStripStatusLabel1.Text == "Done");
             Assert.Equal(form.ToolStripProgressBar1.Maximum, form.ToolStripProgressBar1.Value);
@@ -90,7 +90,7 @@ namespace The_best_Search.Tests
 
             form.УбратьВкладкуToolStripMenuItem.PerformClick();
             form.УбратьВкладкуToolStripMenuItem.PerformClick();
-            Assert.Equal(1, form.TabControl1.TabPages.Count);
+            Assert.Single(form.TabControl1.TabPages);
         }
 
         [Fact]
@@ -141,16 +141,17 @@ namespace The_best_Search.Tests
             listener.Start();
             try
             {
-                var held = listener.GetContextAsync();
+                HttpListenerContext held = null;
+                listener.BeginGetContext(request => held = listener.EndGetContext(request), null);
                 Search("http://127.0.0.1:8723/slow");
-                WaitFor(() => held.IsCompleted);
+                WaitFor(() => held != null);
                 form.Button4.PerformClick();
                 WaitFor(() => form.ToolStripStatusLabel1.Text == "Stopped");
                 try
                 {
                     var page = System.Text.Encoding.UTF8.GetBytes("<title>Slow</title>");
-                    held.Result.Response.OutputStream.Write(page, 0, page.Length);
-                    held.Result.Response.Close();
+                    held.Response.OutputStream.Write(page, 0, page.Length);
+                    held.Response.Close();
                 }
                 catch (IOException)
                 {

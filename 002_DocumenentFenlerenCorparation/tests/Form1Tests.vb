@@ -1,8 +1,3 @@
-Imports System.Drawing
-Imports System.IO
-Imports System.Reflection
-Imports Xunit
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 'Drives Form1 through its own menu items; a dialog is answered as a user would answer it.

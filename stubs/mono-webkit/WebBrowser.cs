@@ -43,7 +43,7 @@ namespace Mono.WebKit
             var browser = control as System.Windows.Forms.WebBrowser;
             if (browser != null)
             {
-                browser.DocumentCompleted += (sender, e) => browser.Document.GetHashCode();
+                browser.DocumentCompleted += (sender, e) => _ = browser.Document;
             }
             return true;
         }
@@ -70,12 +70,11 @@ namespace Mono.WebKit
 
         public void Go(string url)
         {
-            Uri uri;
             if (string.IsNullOrEmpty(url))
             {
                 url = "about:blank";
             }
-            else if (!Uri.TryCreate(url, UriKind.Absolute, out uri))
+            else if (!Uri.TryCreate(url, UriKind.Absolute, out _))
             {
                 url = "http://" + url;
             }
