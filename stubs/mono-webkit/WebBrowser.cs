@@ -145,7 +145,9 @@ namespace Mono.WebKit
         // Starts a load; moved runs on the history once the page has finished.
         private void Open(string uri, Action moved)
         {
-            Stop();
+            // A new load replaces the one under way; only Stop says the load stopped.
+            loading?.CancelAsync();
+            loading = null;
             var started = new LoadStartedEventArgs(uri, "");
             LoadStarted?.Invoke(this, started);
             if (started.Cancel)
@@ -162,7 +164,7 @@ namespace Mono.WebKit
             var client = new WebClient { Encoding = Encoding.UTF8 };
             client.DownloadStringCompleted += (sender, e) => OnControlThread(() =>
             {
-                if (e.Cancelled || loading != client)
+                if (loading != client)
                 {
                     return;
                 }
