@@ -16,14 +16,18 @@ namespace The_best_Search
 
         private void Loading(object sender, WebBrowserProgressChangedEventArgs e)
         {
-            ToolStripProgressBar1.Maximum = Convert.ToInt32(e.MaximumProgress);
-            ToolStripProgressBar1.Value = Convert.ToInt32(e.CurrentProgress);
+            ToolStripProgressBar1.Maximum = Math.Max(0, Convert.ToInt32(e.MaximumProgress));
+            ToolStripProgressBar1.Value = Math.Min(Math.Max(0, Convert.ToInt32(e.CurrentProgress)), ToolStripProgressBar1.Maximum);
         }
 
         private void Done(object sender, WebBrowserDocumentCompletedEventArgs e)
         {
-            TabControl1.SelectedTab.Text = ((WebBrowser)TabControl1.SelectedTab.Controls[0]).DocumentTitle;
-            TextBox1.Text = ((WebBrowser)TabControl1.SelectedTab.Controls[0]).Url.ToString();
+            WebBrowser wb = (WebBrowser)sender;
+            wb.Parent.Text = wb.DocumentTitle;
+            if (wb.Parent == TabControl1.SelectedTab)
+            {
+                TextBox1.Text = wb.Url.ToString();
+            }
         }
 
         private void Timer1_Tick(object sender, EventArgs e)
@@ -67,7 +71,9 @@ namespace The_best_Search
             if (TabControl1.TabPages.Count != 1)
             {
                 //Remove the selected tab page
+                TabPage page = TabControl1.SelectedTab;
                 TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex);
+                page.Dispose();
                 TabControl1.SelectTab(checked(TabControl1.TabPages.Count - 1));
                 tabCount = checked(tabCount - 1);
             }

@@ -2,6 +2,7 @@ using System;
 using System.Diagnostics;
 using System.IO;
 using System.Net;
+using System.Reflection;
 using System.Threading;
 using System.Windows.Forms;
 using Xunit;
@@ -64,6 +65,11 @@ namespace The_best_Search.Tests
             Assert.Equal(Environment.GetEnvironmentVariable("MONO_WEBKIT_HOME"), form.TextBox1.Text);
             WaitFor(() => form.ToolStripStatusLabel1.Text == "Done");
             Assert.Equal(form.ToolStripProgressBar1.Maximum, form.ToolStripProgressBar1.Value);
+
+            // An engine may report -1 for a finished or unknown progress.
+            typeof(WebBrowser).GetMethod("OnProgressChanged", BindingFlags.Instance | BindingFlags.NonPublic)
+                .Invoke(form.TabControl1.SelectedTab.Controls[0], new object[] { new WebBrowserProgressChangedEventArgs(-1, 100) });
+            Assert.Equal(0, form.ToolStripProgressBar1.Value);
         }
 
         [Fact]
@@ -74,6 +80,19 @@ namespace The_best_Search.Tests
             Assert.Equal(1, form.TabControl1.SelectedIndex);
             Assert.IsType<WebBrowser>(form.TabControl1.SelectedTab.Controls[0]);
             WaitFor(() => form.TabControl1.SelectedTab.Text == "Home");
+        }
+
+        [Fact]
+        public void ABackgroundTabTakesItsOwnTitle()
+        {
+            string two = Page("two.html", "Two");
+            Search(two);
+            WaitFor(() => form.TabControl1.SelectedTab.Text == "Two");
+            form.ДобавитьВкладкуToolStripMenuItem.PerformClick();
+            form.TabControl1.SelectedIndex = 0;
+            WaitFor(() => form.TabControl1.TabPages[1].Text == "Home");
+            Assert.Equal("Two", form.TabControl1.TabPages[0].Text);
+            Assert.Equal(two, form.TextBox1.Text);
         }
 
         [Fact]

@@ -20,9 +20,13 @@ Public Class Form1
         dialog.Title = "Open"
         dialog.Filter = "Rich Text Files (*.rtf)|*.rtf"
         If (dialog.ShowDialog() = DialogResult.OK) Then
-            ' The one-argument overload reads the file as RTF, so a file that is not valid RTF
-            ' throws instead of loading as plain text.
-            RichTextBox1.LoadFile(dialog.FileName)
+            ' The one-argument overload reads the file as RTF; a file that is not valid RTF
+            ' is not loaded and its error is shown.
+            Try
+                RichTextBox1.LoadFile(dialog.FileName)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, dialog.Title)
+            End Try
         End If
     End Sub
 

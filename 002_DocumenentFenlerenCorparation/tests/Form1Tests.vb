@@ -17,9 +17,10 @@ Public Class Form1Tests
         Directory.Delete(folder, True)
     End Sub
 
-    'Starts a timer that finds the next modal dialog among the open forms and hands it to answer.
+    'Starts a timer that finds the next modal dialog among the open forms and hands it to answer; it ends with the form.
     Private Sub Answer(answer As Action(Of Form))
         Dim timer As New Timer With {.Interval = 100}
+        AddHandler form.Disposed, Sub() timer.Dispose()
         AddHandler timer.Tick,
             Sub()
                 Dim dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.Modal)
@@ -85,6 +86,19 @@ Public Class Form1Tests
         Answer(Sub(dialog) ChooseFile(dialog, file, "Open"))
         form.ОткрытьToolStripMenuItem.PerformClick()
         Assert.Equal("Opened text", form.RichTextBox1.Text.TrimEnd())
+
+        Dim broken = Path.Combine(folder, "broken.rtf")
+        System.IO.File.WriteAllText(broken, "{\rtf1\'zz}")
+        Dim shown As Form = Nothing
+        Answer(Sub(dialog)
+                   ChooseFile(dialog, broken, "Open")
+                   Answer(Sub(box)
+                              shown = box
+                              Press(box, "OK")
+                          End Sub)
+               End Sub)
+        form.ОткрытьToolStripMenuItem.PerformClick()
+        Assert.NotNull(shown)
     End Sub
 
     <Fact>
