@@ -57,6 +57,15 @@ namespace The_best_Search.Tests
             form.Button6.PerformClick();
         }
 
+        // Searches for a page titled title and waits until the selected tab shows it.
+        private string GoToPage(string title)
+        {
+            string address = Page("two.html", title);
+            Search(address);
+            WaitFor(() => form.TabControl1.SelectedTab.Text == title);
+            return address;
+        }
+
         [Fact]
         public void StartOpensOneTabOnTheHomePage()
         {
@@ -85,9 +94,7 @@ namespace The_best_Search.Tests
         [Fact]
         public void ABackgroundTabTakesItsOwnTitle()
         {
-            string two = Page("two.html", "Two");
-            Search(two);
-            WaitFor(() => form.TabControl1.SelectedTab.Text == "Two");
+            string two = GoToPage("Two");
             form.ДобавитьВкладкуToolStripMenuItem.PerformClick();
             form.TabControl1.SelectedIndex = 0;
             WaitFor(() => form.TabControl1.TabPages[1].Text == "Home");
@@ -127,8 +134,7 @@ namespace The_best_Search.Tests
         [Fact]
         public void BackAndForwardWalkTheHistory()
         {
-            Search(Page("two.html", "Two"));
-            WaitFor(() => form.TabControl1.SelectedTab.Text == "Two");
+            GoToPage("Two");
             form.Button1.PerformClick();
             WaitFor(() => form.TabControl1.SelectedTab.Text == "Home");
             form.Button2.PerformClick();
@@ -146,8 +152,7 @@ namespace The_best_Search.Tests
         [Fact]
         public void HomeGoesToTheHomePage()
         {
-            Search(Page("two.html", "Two"));
-            WaitFor(() => form.TabControl1.SelectedTab.Text == "Two");
+            GoToPage("Two");
             form.Button5.PerformClick();
             WaitFor(() => form.TabControl1.SelectedTab.Text == "Home");
         }
