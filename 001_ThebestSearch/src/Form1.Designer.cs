@@ -528,7 +528,7 @@ namespace The_best_Search
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             set
             {
-                System.EventHandler handler = new System.EventHandler(ИнформацияToolStripMenuItem_Click);
+                System.EventHandler handler = new System.EventHandler(ДанныеСтраницыToolStripMenuItem_Click);
                 if (_ДанныеСтраницыToolStripMenuItem != null)
                 {
                     _ДанныеСтраницыToolStripMenuItem.Click -= handler;

@@ -79,7 +79,7 @@ namespace The_best_Search
             }
         }
 
-        private void ИнформацияToolStripMenuItem_Click(object sender, EventArgs e)
+        private void ДанныеСтраницыToolStripMenuItem_Click(object sender, EventArgs e)
         {
             ((WebBrowser)TabControl1.SelectedTab.Controls[0]).ShowPropertiesDialog();
         }
