@@ -45,8 +45,8 @@ namespace The_best_Search
             TabControl1.SelectedTab.Controls.Add(wb);
             wb.ProgressChanged += Loading;
             wb.DocumentCompleted += Done;
-            tabCount = checked(tabCount + 1);
-            ((WebBrowser)TabControl1.SelectedTab.Controls[0]).GoHome();
+            tabCount++;
+            wb.GoHome();
             Timer1.Enabled = true;
         }
 
@@ -61,8 +61,8 @@ namespace The_best_Search
             TabControl1.SelectedTab.Controls.Add(wb);
             wb.ProgressChanged += Loading;
             wb.DocumentCompleted += Done;
-            tabCount = checked(tabCount + 1);
-            ((WebBrowser)TabControl1.SelectedTab.Controls[0]).GoHome();
+            tabCount++;
+            wb.GoHome();
         }
 
         private void УбратьВкладкуToolStripMenuItem_Click(object sender, EventArgs e)
@@ -74,8 +74,8 @@ namespace The_best_Search
                 TabPage page = TabControl1.SelectedTab;
                 TabControl1.TabPages.RemoveAt(TabControl1.SelectedIndex);
                 page.Dispose();
-                TabControl1.SelectTab(checked(TabControl1.TabPages.Count - 1));
-                tabCount = checked(tabCount - 1);
+                TabControl1.SelectTab(TabControl1.TabPages.Count - 1);
+                tabCount--;
             }
         }
 
